@@ -37,7 +37,7 @@ Partial Class Form1
         Me.BindingNavigatorMoveLastItem = New System.Windows.Forms.ToolStripButton()
         Me.BindingNavigatorSeparator2 = New System.Windows.Forms.ToolStripSeparator()
         Me.MyProductInfoBindingNavigatorSaveItem = New System.Windows.Forms.ToolStripButton()
-        Me.MyProductInfoDataGridView = New System.Windows.Forms.DataGridView()
+        Me.MyProductInfoDataGridView = New SQLServer2005_Xml.UserDeletingDataGridView()
         Me.TextBox1 = New System.Windows.Forms.TextBox()
         Me.Button1 = New System.Windows.Forms.Button()
         Me.Label1 = New System.Windows.Forms.Label()
