@@ -1,5 +1,3 @@
-Imports Xunit
-
 ' Runs against the SQL Server stand-in that test.sh starts on a fresh database; each test sets the
 ' rows it needs first.
 Public Class Form1Tests

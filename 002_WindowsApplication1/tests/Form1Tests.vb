@@ -1,5 +1,3 @@
-Imports Xunit
-
 Public Class Form1Tests
 
     <Fact>
