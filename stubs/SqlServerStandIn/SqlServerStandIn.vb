@@ -51,10 +51,6 @@ Module SqlServerStandIn
                             Send(stream, Run(Encoding.Unicode.GetString(message, skip, message.Length - skip), New List(Of SqliteParameter), &HFD))
                         Case &H3 ' RPC
                             Send(stream, RunRpc(message))
-                        Case &H6 ' attention: every request has been answered in full already
-                            Dim response As New BinaryWriter(New MemoryStream())
-                            WriteDone(response, &HFD, &H20, 0, 0)
-                            Send(stream, ToBytes(response))
                     End Select
                 Loop
             Catch ex As IOException
@@ -244,8 +240,8 @@ Module SqlServerStandIn
         WriteDone(response, doneToken, &H11, &HC1, rows)
     End Sub
 
-    ' DONE, DONEINPROC or DONEPROC: status (1 more results, 2 error, &H10 count given, &H20
-    ' attention acknowledged), the statement's token (&HC1 SELECT) and the row count.
+    ' DONE, DONEINPROC or DONEPROC: status (1 more results, 2 error, &H10 count given), the
+    ' statement's token (&HC1 SELECT) and the row count.
     Private Sub WriteDone(ByVal response As BinaryWriter, ByVal token As Byte, ByVal status As UShort, ByVal statement As UShort, ByVal count As Long)
         response.Write(token)
         response.Write(status)
