@@ -47,12 +47,17 @@ Public Class Form1
 
     Private Sub btnAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAdd.Click
         ''足される数を準備する
-        Dim intFeet1 As Integer = Int32.Parse(txtFeet1.Text)
-        ' Parse throws on empty or non-numeric text, and nothing here catches it.
-        Dim dblInches1 As Double = Double.Parse(txtInches1.Text)
+        Dim intFeet1 As Integer
+        Dim dblInches1 As Double
         ''足す数を準備する
-        Dim intFeet2 As Integer = Int32.Parse(txtFeet2.Text)
-        Dim dblInches2 As Double = Double.Parse(txtInches2.Text)
+        Dim intFeet2 As Integer
+        Dim dblInches2 As Double
+        ' An empty or non-numeric box is reported instead of being parsed.
+        If Not (Int32.TryParse(txtFeet1.Text, intFeet1) AndAlso Double.TryParse(txtInches1.Text, dblInches1) AndAlso _
+                Int32.TryParse(txtFeet2.Text, intFeet2) AndAlso Double.TryParse(txtInches2.Text, dblInches2)) Then
+            MessageBox.Show("フィートには整数、インチには数値を入力してください。")
+            Return
+        End If
         ''足される数（インスタンス）を生成する
         Dim FI1 As New FeetInches(intFeet1, dblInches1)
         ''足す数（インスタンス）を生成する

@@ -10,6 +10,21 @@ Public Class Form1Tests
             form.Controls("txtInches2").Text = "11"
             CType(form.Controls("btnAdd"), Button).PerformClick()
             Assert.Equal("10フィート1.5インチ", form.Controls("txtAnswer").Text)
+            ' An empty box gets a message, which the timer closes, and no sum.
+            form.Controls("txtInches2").Text = ""
+            Dim closed As Integer = 0
+            Using closer As New Timer() With {.Interval = 200}
+                AddHandler closer.Tick, Sub()
+                                            For Each dialog As Form In Application.OpenForms.Cast(Of Form)().Where(Function(f) f IsNot form).ToList()
+                                                dialog.Close()
+                                                closed += 1
+                                            Next
+                                        End Sub
+                closer.Start()
+                CType(form.Controls("btnAdd"), Button).PerformClick()
+            End Using
+            Assert.Equal(1, closed)
+            Assert.Equal("10フィート1.5インチ", form.Controls("txtAnswer").Text)
         End Using
     End Sub
 
