@@ -36,6 +36,8 @@ Public Class Form1
                 With XmlWrite
                     'レコードの取得
                     Dim myRecord As DataGridViewRow = Me.MyProductInfoDataGridView.Rows(x)
+                    ' A row from 新規追加 that is not in the table yet is empty and is not written.
+                    If CType(myRecord.DataBoundItem, DataRowView).IsNew Then Continue For
 
                     .WriteStartElement("商品")
                     .WriteStartElement("品番")

@@ -56,8 +56,11 @@ Public Class Form1Tests
             Grid(form).Rows(0).Cells(1).Value = "ふじ"
             ' Moving to the next row, as Enter does, ends the row's edit in the table.
             Grid(form).CurrentCell = Grid(form).Rows(1).Cells(1)
+            ' An empty row from 新規追加, not yet in the table, is left out.
+            NavigatorItem(form, "BindingNavigatorAddNewItem").PerformClick()
             CType(form.Controls("Button1"), Button).PerformClick()
             Assert.Equal("ふじ", Adapter.GetData().Rows(0)("品名"))
+            Assert.Equal(2, XDocument.Load(file).Root.Elements("商品").Count())
             Dim product As XElement = XDocument.Load(file).Root.Element("商品")
             Assert.Equal({"A001", "ふじ", "120", "青森"}, product.Elements().Select(Function(e) e.Value))
             Assert.Contains("      <品名>ふじ</品名>", form.Controls("TextBox1").Text)
