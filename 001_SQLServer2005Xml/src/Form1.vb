@@ -23,48 +23,49 @@ Public Class Form1
         myUpdateTable.Update(Me.MyProductDataDataSet.myProductInfo)
 
         'Xmlデータの書き込み開始
-        Dim XmlWrite As New XmlTextWriter(curDir & "\data\productData.xml", System.Text.Encoding.GetEncoding("UTF-8"))
-        With XmlWrite
-            .Formatting = Formatting.Indented
-            .Indentation = 3
+        Using XmlWrite As New XmlTextWriter(curDir & "\data\productData.xml", System.Text.Encoding.GetEncoding("UTF-8"))
+            With XmlWrite
+                .Formatting = Formatting.Indented
+                .Indentation = 3
 
-            .WriteStartDocument()
-            .WriteStartElement("商品情報")
-            ' Cell indexes 0 to 3 follow the designer's column order.
-            For x As Integer = 0 To Me.MyProductInfoDataGridView.Rows.Count - 1
+                .WriteStartDocument()
+                .WriteStartElement("商品情報")
+                ' Cell indexes 0 to 3 follow the designer's column order.
+                For x As Integer = 0 To Me.MyProductInfoDataGridView.Rows.Count - 1
 
-                With XmlWrite
-                    'レコードの取得
-                    Dim myRecord As DataGridViewRow = Me.MyProductInfoDataGridView.Rows(x)
-                    ' A row from 新規追加 that is not in the table yet is empty and is not written.
-                    If CType(myRecord.DataBoundItem, DataRowView).IsNew Then Continue For
+                    With XmlWrite
+                        'レコードの取得
+                        Dim myRecord As DataGridViewRow = Me.MyProductInfoDataGridView.Rows(x)
+                        ' A row from 新規追加 that is not in the table yet is empty and is not written.
+                        If CType(myRecord.DataBoundItem, DataRowView).IsNew Then Continue For
 
-                    .WriteStartElement("商品")
-                    .WriteStartElement("品番")
-                    .WriteString(CStr(myRecord.Cells(0).Value))
-                    .WriteEndElement()
+                        .WriteStartElement("商品")
+                        .WriteStartElement("品番")
+                        .WriteString(CStr(myRecord.Cells(0).Value))
+                        .WriteEndElement()
 
-                    .WriteStartElement("品名")
-                    .WriteString(CStr(myRecord.Cells(1).Value))
-                    .WriteEndElement()
+                        .WriteStartElement("品名")
+                        .WriteString(CStr(myRecord.Cells(1).Value))
+                        .WriteEndElement()
 
-                    .WriteStartElement("単価")
-                    .WriteString(myRecord.Cells(2).Value.ToString())
-                    .WriteEndElement()
+                        .WriteStartElement("単価")
+                        .WriteString(myRecord.Cells(2).Value.ToString())
+                        .WriteEndElement()
 
-                    .WriteStartElement("仕入先")
-                    .WriteString(CStr(myRecord.Cells(3).Value))
-                    .WriteEndElement()
-                    .WriteEndElement()
+                        .WriteStartElement("仕入先")
+                        .WriteString(CStr(myRecord.Cells(3).Value))
+                        .WriteEndElement()
+                        .WriteEndElement()
 
-                End With
-            Next
-            XmlWrite.WriteEndElement()
-            XmlWrite.WriteEndDocument()
-            XmlWrite.Flush()
-            ' Closed before loading so the file is complete.
-            XmlWrite.Close()
-        End With
+                    End With
+                Next
+                XmlWrite.WriteEndElement()
+                XmlWrite.WriteEndDocument()
+                XmlWrite.Flush()
+                ' Closed before loading so the file is complete.
+                XmlWrite.Close()
+            End With
+        End Using
 
         Dim myDoc As New Xml.XmlDocument()
         myDoc.XmlResolver = Nothing
