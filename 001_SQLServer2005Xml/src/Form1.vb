@@ -7,7 +7,12 @@ Public Class Form1
         ' Commits the cell being edited and pushes it into the table, otherwise Update would miss
         ' it.
         Me.Validate()
-        Me.MyProductInfoBindingSource.EndEdit()
+        Try
+            Me.MyProductInfoBindingSource.EndEdit()
+        Catch ex As NoNullAllowedException
+            ' A row from 新規追加 with empty fields stays out of the table, as in the grid.
+            MessageBox.Show("各フィールドの未入力は許可されません。")
+        End Try
         Me.MyProductInfoTableAdapter.Update(Me.MyProductDataDataSet.myProductInfo)
 
     End Sub

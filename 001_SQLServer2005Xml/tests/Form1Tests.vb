@@ -41,7 +41,21 @@ Public Class Form1Tests
         Using form As New Form1()
             form.Show()
             Grid(form).Rows(1).Cells(2).Value = 95
-            NavigatorItem(form, "MyProductInfoBindingNavigatorSaveItem").PerformClick()
+            ' An empty row from 新規追加, current when saving, gets the grid's message and the rest is saved.
+            NavigatorItem(form, "BindingNavigatorAddNewItem").PerformClick()
+            Grid(form).CurrentCell = Grid(form).Rows(2).Cells(1)
+            Dim closed As Integer = 0
+            Using closer As New Timer() With {.Interval = 200}
+                AddHandler closer.Tick, Sub()
+                                            For Each dialog As Form In Application.OpenForms.Cast(Of Form)().Where(Function(f) f IsNot form).ToList()
+                                                dialog.Close()
+                                                closed += 1
+                                            Next
+                                        End Sub
+                closer.Start()
+                NavigatorItem(form, "MyProductInfoBindingNavigatorSaveItem").PerformClick()
+            End Using
+            Assert.Equal(1, closed)
         End Using
         Assert.Equal(95, Adapter.GetData().Rows.Find("A002")("単価"))
     End Sub
