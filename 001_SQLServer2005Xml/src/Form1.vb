@@ -24,6 +24,8 @@ Public Class Form1
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         'プロジェクトのディレクトリパスを取得
         Dim curDir As String = System.IO.Path.GetDirectoryName(Application.StartupPath)
+        ' Saves as データの保存 does, so that an edit still open in the grid reaches the database too.
+        MyProductInfoBindingNavigatorSaveItem_Click(Nothing, Nothing)
         Dim myUpdateTable As New myProductDataDataSetTableAdapters.myProductInfoTableAdapter()
         myUpdateTable.Update(Me.MyProductDataDataSet.myProductInfo)
 

@@ -67,13 +67,16 @@ Public Class Form1Tests
         Directory.CreateDirectory(Path.GetDirectoryName(file))
         Using form As New Form1()
             form.Show()
-            Grid(form).Rows(0).Cells(1).Value = "ふじ"
-            ' Moving to the next row, as Enter does, ends the row's edit in the table.
-            Grid(form).CurrentCell = Grid(form).Rows(1).Cells(1)
+            ' Typed into a cell and committed as the button takes the focus; the row's edit stays open.
+            Grid(form).CurrentCell = Grid(form).Rows(0).Cells(1)
+            Grid(form).BeginEdit(True)
+            Grid(form).EditingControl.Text = "ふじ"
+            form.Controls("Button1").Focus()
+            CType(form.Controls("Button1"), Button).PerformClick()
+            Assert.Equal("ふじ", Adapter.GetData().Rows(0)("品名"))
             ' An empty row from 新規追加, not yet in the table, is left out.
             NavigatorItem(form, "BindingNavigatorAddNewItem").PerformClick()
             CType(form.Controls("Button1"), Button).PerformClick()
-            Assert.Equal("ふじ", Adapter.GetData().Rows(0)("品名"))
             Assert.Equal(2, XDocument.Load(file).Root.Elements("商品").Count())
             Dim product As XElement = XDocument.Load(file).Root.Element("商品")
             Assert.Equal({"A001", "ふじ", "120", "青森"}, product.Elements().Select(Function(e) e.Value))
