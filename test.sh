@@ -7,7 +7,7 @@ export MONO_IOMAP=all
 work=$(mktemp -d)
 trap 'kill $(jobs -p) 2>/dev/null; rm -rf "$work"' EXIT
 if [ -z "${DISPLAY:-}" ]; then
-  Xvfb :97 -screen 0 1280x800x24 >/dev/null 2>&1 &
+  Xvfb :97 -screen 0 1280x800x24 -noreset >/dev/null 2>&1 &
   export DISPLAY=:97
 fi
 dotnet build stubs/SqlServerStandIn
