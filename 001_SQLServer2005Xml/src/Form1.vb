@@ -95,11 +95,11 @@ Public Class Form1
 
     Private Sub MyProductInfoDataGridView_UserDeletingRow(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowCancelEventArgs) Handles MyProductInfoDataGridView.UserDeletingRow
         ' レコードの次対象とするフィールドを選択してください。
-        Dim name As String = CStr(e.Row.Cells(0).Value)
+        Dim productNumber As String = CStr(e.Row.Cells(0).Value)
 
         ' メッセージボックスの表示と応答の取得
         Dim res As Integer = _
-            MessageBox.Show(name + "のデータを削除しますか？", "削除確認", MessageBoxButtons.OKCancel)
+            MessageBox.Show(productNumber + "のデータを削除しますか？", "削除確認", MessageBoxButtons.OKCancel)
         ' その結果に応じて処理を分岐
         Select Case res
             ' Only Cancel keeps the row; OK lets the deletion proceed.
