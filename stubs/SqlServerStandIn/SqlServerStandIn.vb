@@ -1,5 +1,5 @@
 ' A stand-in for SQL Server 2005, for this project's own runs and tests only. It speaks the part of
-' TDS 7.2 that Mono's SqlClient uses for 001's jobs (PRELOGIN, LOGIN7, SQL batches and RPC
+' TDS 7.2 that Mono's SqlClient uses for 001 (PRELOGIN, LOGIN7, SQL batches and RPC
 ' sp_executesql) and hands every statement, as it is, to a SQLite database attached as schema dbo.
 ' Usage: SqlServerStandIn DATABASE-FILE [PORT] [SCRIPT.sql ...]; the scripts run on a new database.
 Module SqlServerStandIn
